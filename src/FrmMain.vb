@@ -27,7 +27,7 @@ Public Class FrmMain
     Dim dblLMinKiloperUur As Double
     Dim GramPerSlag As Double
     Dim AantalCil As Integer
-    Dim OmwHz As Short
+    Dim OmwHz As Double
     Dim IntMotorCorrectie As Integer
     Dim Taal As String
 
@@ -272,14 +272,13 @@ Public Class FrmMain
         dblLMmetCorrectie = dblLMzonderCorrectie * dblLuchtgewichtMotortemp_bij_spruitstukdruk ' nu met correctie op gewicht
         dblLMmetCorrectiesec = dblLMmetCorrectie / (60 * 60) ' per seconde
         AantalCil = TbAantalCil.Text
-        ' OmwHz is a Short, so revolutions per second are rounded to a whole number. 835 rpm gives
-        ' 13.92, which is stored as 14. At 30 rpm or less it becomes 0, and the division below
-        ' then yields an infinite or NaN result.
+        ' OmwHz holds the revolutions per second as a Double: 835 rpm gives 13.92. At 0 rpm it is
+        ' 0, and the division below then yields a NaN result.
         OmwHz = intToerental / 60.0
 
         ' Grams per second divided by revolutions per second gives grams per revolution. A
         ' four-stroke cylinder draws once every two revolutions, so AantalCil / 2 intake strokes
-        ' share each revolution. Example: 4.61 / 14 / 2 ≈ 0.165 g per stroke. This is Double
+        ' share each revolution. Example: 4.61 / 13.92 / 2 ≈ 0.166 g per stroke. This is Double
         ' division, so a cylinder count of 0 gives an infinite result, not an exception.
         GramPerSlag = (dblLMmetCorrectiesec / OmwHz) / (AantalCil / 2) 'Volgens het antwoord wat ik kreeg
 

@@ -91,12 +91,12 @@ Public Class FrmMainTests
     Public Sub Start_ShowsTheThreeResults()
         Assert.False(Ctl("LblGram").Visible)
         CType(Ctl("BtnStart"), Button).PerformClick()
-        Uitkomsten("4.61", "16.59", "0.16")
+        Uitkomsten("4.61", "16.59", "0.17")
         Assert.True(Ctl("LblGram").Visible AndAlso Ctl("LblKilo").Visible AndAlso Ctl("LblGramSlag").Visible)
         ' 1.293 × 273 / 293 × 0.5 g per litre × 1600 cc × 45 × 60 / 1000 per hour = 0.72 g/s and 2.60 kg/h;
-        ' 90 rpm is 1.5 rev/s, stored as 2: 0.7228 / 2 / (6 / 2) = 0.12 g per stroke.
+        ' 90 rpm is 1.5 rev/s: 0.7228 / 1.5 / (6 / 2) = 0.16 g per stroke.
         Invoer("1600", "90", "500", "20", "6")
-        Uitkomsten("0.72", "2.60", "0.12")
+        Uitkomsten("0.72", "2.60", "0.16")
     End Sub
 
     <Fact>
@@ -110,7 +110,7 @@ Public Class FrmMainTests
         Correctie.CheckState = CheckState.Unchecked
         Assert.Equal(Color.Green, Ctl("LblMelding").ForeColor)
         Assert.Equal("Er word geen correctie voor de inwendige weerstand van de motor toegepast.", Ctl("LblMelding").Text)
-        Uitkomsten("4.61", "16.59", "0.16")
+        Uitkomsten("4.61", "16.59", "0.17")
     End Sub
 
     <Fact>
