@@ -7,7 +7,8 @@ Public Class FrmMain
     Dim Versie As String = "(v 05.2012)"
 
     ''' <summary>
-    ''' The text boxes must hold numbers, because each implicit conversion throws on any other text.
+    ''' The text boxes must hold numbers: each implicit conversion throws on any other text, and
+    ''' BtnStart_Click shows the reason in a message box.
     ''' Decimals are rounded for the Integer fields.
     ''' </summary>
     Dim intInhoud As Integer
@@ -50,7 +51,8 @@ Public Class FrmMain
 
     ''' <summary>
     ''' Activated fires every time the form regains focus, not just once. The texts are therefore
-    ''' rewritten after each dialog or window switch.
+    ''' rewritten after each dialog or window switch; LblMelding only while no correction is applied,
+    ''' so the correction notice stays.
     ''' </summary>
     Private Sub FrmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         '×××××××××××××××××××××××××××××××××××××××××××××××××××××××××××××××××
@@ -82,7 +84,7 @@ Public Class FrmMain
     Sub Taal_NL()
         'instelling taal NL
         Lblinfo.Text = "Vul alle velden in en klik op start om de berekening te starten."
-        LblMelding.Text = "Er word geen correctie voor de inwendige weerstand van de motor toegepast."
+        If CBcor.Checked = False Then LblMelding.Text = "Er word geen correctie voor de inwendige weerstand van de motor toegepast."
         ActiveForm.Text = "Maf-Calc " & Versie
         Label1.Text = "Berekening voor aangezogen luchthoeveelheid"
         Label2.Text = "Cilinderinhoud"
@@ -102,7 +104,7 @@ Public Class FrmMain
     Sub Taal_EN()
         'instelling taal EN
         Lblinfo.Text = "Fill in all fields and click Start to start the calculation."
-        LblMelding.Text = "No correction for the internal resistance of the motor used."
+        If CBcor.Checked = False Then LblMelding.Text = "No correction for the internal resistance of the motor used."
         ActiveForm.Text = "Airmass calculator " & Versie
         Label1.Text = "Calculation of intake air quantity"
         Label2.Text = "Cylinder contents"
@@ -122,7 +124,7 @@ Public Class FrmMain
     Sub Taal_DE()
         'instelling taal DE
         Lblinfo.Text = "Füllen Sie alle Felder aus und klicken Sie auf Start, um die Berechnung zu starten."
-        LblMelding.Text = "Keine Korrektur für den inneren Widerstand des Motors verwendet."
+        If CBcor.Checked = False Then LblMelding.Text = "Keine Korrektur für den inneren Widerstand des Motors verwendet."
         ActiveForm.Text = "Luft Massenberechnung " & Versie
         Label1.Text = "Berechnung der angesaugten Luftmenge"
         Label2.Text = "Cylinder Inhalt"
@@ -166,9 +168,14 @@ Public Class FrmMain
         LblGramSlag.Text = " "
         ' Clears every intermediate field before both calculations refill them from the text
         ' boxes.
-        wissendata()
-        Berekening()
-        Gram_per_Slag()
+        ' Text that is not a number makes the conversions throw; the message box then says why.
+        Try
+            wissendata()
+            Berekening()
+            Gram_per_Slag()
+        Catch ex As Exception
+            MsgBox("Berekening: " & Err.Description)
+        End Try
         ' Returns focus to the first box, whose Enter handler selects its text so a new value
         ' replaces it.
         TbInhoud.Focus()

@@ -62,6 +62,14 @@ Public Class FrmMainTests
         Return Gevonden
     End Function
 
+    ''' <summary>
+    ''' A message box draws its text itself, so it is read from the form's own fields.
+    ''' </summary>
+    Private Shared Function Teksten(ByVal Melding As Form) As IEnumerable(Of String)
+        Return From Veld In Melding.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+               Select TryCast(Veld.GetValue(Melding), String)
+    End Function
+
     Private Sub Invoer(ByVal Inhoud As String, ByVal Toerental As String, ByVal Druk As String, ByVal Temp As String, ByVal AantalCil As String)
         Ctl("TbInhoud").Text = Inhoud
         Ctl("TbToerental").Text = Toerental
@@ -97,6 +105,10 @@ Public Class FrmMainTests
         ' 90 rpm is 1.5 rev/s: 0.7228 / 1.5 / (6 / 2) = 0.16 g per stroke.
         Invoer("1600", "90", "500", "20", "6")
         Uitkomsten("0.72", "2.60", "0.16")
+        ' An empty box is not a number: a message box says why, and the program goes on.
+        Dim Melding As Form = Dialoog(Sub() Invoer("1600", "", "500", "20", "6"), Sub(Venster) Venster.Close())
+        Assert.Contains("Berekening: Conversion from string """" to type 'Integer' is not valid.", Teksten(Melding))
+        Assert.False(Frm.IsDisposed)
     End Sub
 
     <Fact>
@@ -152,10 +164,7 @@ Public Class FrmMainTests
     Public Sub Handleiding_ShowsWhyTheManualDidNotOpen()
         Dim Melding As Form = Dialoog(Sub() Frm.Menu.MenuItems(0).PerformClick(), Sub(Venster) Venster.Close())
         Assert.NotNull(Melding)
-        ' The message box draws its text itself, so it is read from the form's own fields.
-        Dim Teksten = From Veld In Melding.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                      Select TryCast(Veld.GetValue(Melding), String)
-        Assert.Contains("Laden handleiding: Cannot find the specified file", Teksten)
+        Assert.Contains("Laden handleiding: Cannot find the specified file", Teksten(Melding))
     End Sub
 
 End Class
