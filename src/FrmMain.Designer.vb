@@ -19,7 +19,7 @@ Partial Class FrmMain
     Friend WithEvents LblMelding As System.Windows.Forms.Label
     Friend WithEvents TbAantalCil As System.Windows.Forms.TextBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Dim LblGramSlag As System.Windows.Forms.Label
+    Friend WithEvents LblGramSlag As System.Windows.Forms.Label
     Friend WithEvents CBcor As System.Windows.Forms.CheckBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
