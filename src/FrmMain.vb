@@ -353,7 +353,7 @@ Public Class FrmMain
         Frmtemp.ShowDialog()
     End Sub
 
-#Region " Event Handlers for Textbox CheckState change "
+#Region " Event Handlers for Textbox Enter and KeyDown "
 
     ''' <summary>
     ''' Selecting all on entry lets a typed value replace the old one. The KeyDown handlers below
